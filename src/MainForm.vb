@@ -1,0 +1,47 @@
+Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    ' Register hides itself instead of closing, so the one instance is shown again.
+    Private reg As New Register
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    <STAThread()> Public Shared Sub Main()
+        ' The first run has no profile; without one there is nothing to log on to.
+        If Not System.IO.File.Exists("C:\DATA\pprofile.bee") Then
+            Dim first As New Profile
+            first.ShowDialog()
+            If Not System.IO.File.Exists("C:\DATA\pprofile.bee") Then Exit Sub
+        End If
+        ' login cancels its own closing until the log-on succeeds.
+        Dim logon As New login
+        logon.ShowDialog()
+        Application.Run(New MainForm)
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim p As New Practice
+        p.timely = CheckBox1.Checked
+        p.Show()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim s As New Scramble
+        s.Show()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim t As New Tools
+        t.Show()
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        reg.Show()
+    End Sub
+End Class
