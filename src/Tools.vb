@@ -241,9 +241,9 @@ Public Class Tools
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Dim b As Boolean
         b = True
-        ' Whether register1.html exists decides both the unregistered notice and the download line
+        ' Whether register.bee exists decides both the unregistered notice and the download line
         ' below.
-        Dim file1 As New System.IO.FileInfo("C:\DATA\register1.html")
+        Dim file1 As New System.IO.FileInfo("C:\DATA\register.bee")
         RichTextBox2.ResetText()
 
         If file1.Exists = False Then
@@ -266,7 +266,7 @@ Public Class Tools
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         RichTextBox2.ResetText()
-        Dim file1 As New System.IO.FileInfo("C:\DATA\register1.html")
+        Dim file1 As New System.IO.FileInfo("C:\DATA\register.bee")
         If file1.Exists = False Then
             RichTextBox2.AppendText("You are using an unregistered version. Please register your software!" & vbCr & vbCr)
         End If
