@@ -255,6 +255,7 @@ Public Class Practice
 			
 			If InStr(DWord1, ",") <= 0 Then
 				DWord = DWord1
+				DSentence = ""
 			Else
 				
 				DWord = Mid(DWord1, 1, DWord1.IndexOf(","))
@@ -284,12 +285,6 @@ Public Class Practice
 			
 			If RichTextBox1.Visible = False Then
 				RichTextBox1.Visible = True
-			End If
-			
-			If Total > 0 Then
-				FileOpen(2, "C:\data\scores.bee", OpenMode.Append)
-				PrintLine(2, Today.Date & ",Practice," & ListBox1.SelectedItem & "," & Total & "," & RightAnswer & "," & Wrong & ",")
-				FileClose(2)
 			End If
 			
 		End If

@@ -22,6 +22,7 @@ Namespace AxAgentObjects
         Inherits Control
 
         Public ReadOnly Characters As New AgentCharacters
+        Private dragging As Boolean
         Public Event ClickEvent(ByVal sender As Object, ByVal e As _AgentEvents_ClickEvent)
         Public Event DblClick(ByVal sender As Object, ByVal e As _AgentEvents_DblClickEvent)
         Public Event DragStart(ByVal sender As Object, ByVal e As _AgentEvents_DragStartEvent)
@@ -38,7 +39,8 @@ Namespace AxAgentObjects
 
         Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
             MyBase.OnMouseMove(e)
-            If e.Button = MouseButtons.Left Then RaiseEvent DragStart(Me, New _AgentEvents_DragStartEvent)
+            If e.Button = MouseButtons.Left And Not dragging Then RaiseEvent DragStart(Me, New _AgentEvents_DragStartEvent)
+            dragging = e.Button = MouseButtons.Left
         End Sub
     End Class
 

@@ -14,6 +14,9 @@ Module Ui
     ' A working folder whose C:/DATA, with the links C:/data and c:, receives every spelling of
     ' the program's data paths.
     Function Fresh() As String
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            f.Close()
+        Next
         Dim root = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(root, "C:", "DATA"))
         Process.Start("ln", "-s DATA " & root & "/C:/data").WaitForExit()
