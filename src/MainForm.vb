@@ -13,11 +13,12 @@ Public Class MainForm
     End Sub
 
     <STAThread()> Public Shared Sub Main()
-        ' The first run has no profile; without one there is nothing to log on to.
-        If Not System.IO.File.Exists("C:\DATA\pprofile.bee") Then
+        ' The first run has no profile; without one there is nothing to log on to. Mono finds
+        ' these paths with forward slashes only.
+        If Not System.IO.File.Exists("C:/DATA/pprofile.bee") Then
             Dim first As New Profile
             first.ShowDialog()
-            If Not System.IO.File.Exists("C:\DATA\pprofile.bee") Then Exit Sub
+            If Not System.IO.File.Exists("C:/DATA/pprofile.bee") Then Exit Sub
         End If
         ' login cancels its own closing until the log-on succeeds.
         Dim logon As New login

@@ -186,7 +186,7 @@ Public Class Tools
                      & " Cannot be opened. Please use associated program!", MsgBoxStyle.Exclamation)
                 Exit Sub
             Else
-                System.Windows.Forms.Form.ActiveForm.Text = "Hosanna Editor - " & path
+                Me.Text = "Hosanna Editor - " & path
             End If
         End If
         ' path stays Nothing when the dialog was cancelled.
@@ -243,7 +243,7 @@ Public Class Tools
         b = True
         ' Whether register.bee exists decides both the unregistered notice and the download line
         ' below.
-        Dim file1 As New System.IO.FileInfo("C:\DATA\register.bee")
+        Dim file1 As New System.IO.FileInfo("C:/DATA/register.bee")
         RichTextBox2.ResetText()
 
         If file1.Exists = False Then
@@ -266,7 +266,7 @@ Public Class Tools
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         RichTextBox2.ResetText()
-        Dim file1 As New System.IO.FileInfo("C:\DATA\register.bee")
+        Dim file1 As New System.IO.FileInfo("C:/DATA/register.bee")
         If file1.Exists = False Then
             RichTextBox2.AppendText("You are using an unregistered version. Please register your software!" & vbCr & vbCr)
         End If
@@ -506,11 +506,13 @@ Public Class Tools
         Catch objFileNotFound As FileNotFoundException
             'there is no original file (maybe someone erase ! create a new one!
             FileClose(7)
-            ' The new index names Main, but Main.bee is not created here. If that file is absent,
-            ' the load stops when it is opened.
+            ' The new index names Main, and an empty Main.bee is made with it, since a missing
+            ' list file stops the load when it is opened.
             FileOpen(7, "C:\DATA\lists.bee", OpenMode.Output)
             PrintLine(7, "Main" & "," & "C:\data\Main.bee" & ",")
             FileClose(7)
+            FileOpen(8, "C:\data\Main.bee", OpenMode.Output)
+            FileClose(8)
         End Try
 
         'set the counter
@@ -571,7 +573,7 @@ Public Class Tools
         If TreeView1.SelectedNode.Parent Is Nothing = False And TreeView1.SelectedNode.IsSelected = b Then
             If MessageBox.Show("Are you sure you want to delete " & TreeView1.SelectedNode.Text & " from " & TreeView1.SelectedNode.Parent.Text & "?", "Delete a word", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 'deleting try to abbord
-                TreeView1.Nodes.Remove(TreeView1.SelectedNode)
+                TreeView1.SelectedNode.Remove()
             End If
             Cursor.Current = Cursors.Default 'set to defaut
         Else

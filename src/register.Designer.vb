@@ -85,6 +85,10 @@ Partial Class Register
         Me.OleDbDataAdapter1.InsertCommand = Me.OleDbInsertCommand1
         Me.OleDbDataAdapter1.SelectCommand = Me.OleDbSelectCommand1
         Me.OleDbDataAdapter1.UpdateCommand = Me.OleDbUpdateCommand1
+        ' Mono's OleDb throws when these are finalized, and nothing connects or disposes them.
+        For Each c As System.ComponentModel.Component In New System.ComponentModel.Component() {Me.OleDbSelectCommand1, Me.OleDbInsertCommand1, Me.OleDbUpdateCommand1, Me.OleDbDeleteCommand1, Me.OleDbDataAdapter1}
+            GC.SuppressFinalize(c)
+        Next
         '
         'Panel1
         '

@@ -16,6 +16,7 @@ Module Ui
     Function Fresh() As String
         For Each f As Form In New ArrayList(Application.OpenForms)
             f.Close()
+            f.Dispose()
         Next
         Dim root = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Path.Combine(root, "C:", "DATA"))
@@ -69,6 +70,7 @@ Module Ui
                 f.DialogResult = DialogResult.Yes
             ElseIf f.GetType() Is GetType(Form) AndAlso f.Visible Then
                 ' InputBox's prompt: a plain form with a text box and an OK button
+                f.Owner = Nothing   ' Mono's finalizer fails on an owned form that was never disposed
                 For Each c As Control In f.Controls
                     If TypeOf c Is TextBox Then c.Text = If(Inputs.Count > 0, Inputs.Dequeue(), "")
                 Next
