@@ -1,5 +1,6 @@
 ' Stand-in for Microsoft Agent's ActiveX control (AxAgentObjects / AgentObjects), which needs COM
-' and Windows. The character speaks by writing "Name: text" to standard output.
+' and Windows. The character is a small window with its name; it speaks by writing "Name: text"
+' to standard output.
 Namespace AgentObjects
     Public Interface IAgentCtlCharacterEx
         Sub Show()
@@ -21,34 +22,45 @@ Namespace AxAgentObjects
     Public Class AxAgent
         Inherits Control
 
-        Public ReadOnly Characters As New AgentCharacters
-        Private dragging As Boolean
+        Public ReadOnly Characters As AgentCharacters
         Public Event ClickEvent(ByVal sender As Object, ByVal e As _AgentEvents_ClickEvent)
         Public Event DblClick(ByVal sender As Object, ByVal e As _AgentEvents_DblClickEvent)
         Public Event DragStart(ByVal sender As Object, ByVal e As _AgentEvents_DragStartEvent)
+        Private dragging As Boolean
 
-        Protected Overrides Sub OnClick(ByVal e As EventArgs)
-            MyBase.OnClick(e)
-            RaiseEvent ClickEvent(Me, New _AgentEvents_ClickEvent)
+        Public Sub New()
+            Characters = New AgentCharacters(Me)
         End Sub
 
-        Protected Overrides Sub OnDoubleClick(ByVal e As EventArgs)
-            MyBase.OnDoubleClick(e)
-            RaiseEvent DblClick(Me, New _AgentEvents_DblClickEvent)
-        End Sub
-
-        Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
-            MyBase.OnMouseMove(e)
-            If e.Button = MouseButtons.Left And Not dragging Then RaiseEvent DragStart(Me, New _AgentEvents_DragStartEvent)
-            dragging = e.Button = MouseButtons.Left
-        End Sub
+        ' A character stands in a small window of its own, as Agent's do. Clicking, double-clicking
+        ' or dragging it raises this control's events.
+        Friend Function NewWindow(ByVal name As String) As Form
+            Dim window As New Form With {.Text = name, .Owner = FindForm(), .ShowInTaskbar = False,
+                .FormBorderStyle = FormBorderStyle.FixedToolWindow, .ClientSize = New Drawing.Size(90, 60),
+                .StartPosition = FormStartPosition.Manual, .Location = PointToScreen(Drawing.Point.Empty)}
+            Dim face As New Label With {.Text = name, .Dock = DockStyle.Fill, .TextAlign = Drawing.ContentAlignment.MiddleCenter}
+            window.Controls.Add(face)
+            AddHandler face.Click, Sub() RaiseEvent ClickEvent(Me, New _AgentEvents_ClickEvent)
+            AddHandler face.DoubleClick, Sub() RaiseEvent DblClick(Me, New _AgentEvents_DblClickEvent)
+            AddHandler face.MouseMove, Sub(sender As Object, e As MouseEventArgs)
+                                           If e.Button = MouseButtons.Left And Not dragging Then RaiseEvent DragStart(Me, New _AgentEvents_DragStartEvent)
+                                           dragging = e.Button = MouseButtons.Left
+                                       End Sub
+            Return window
+        End Function
     End Class
 
     Public Class AgentCharacters
+        Private ReadOnly agent As AxAgent
         Private ReadOnly loaded As New Collections.Generic.Dictionary(Of String, AgentCharacter)(StringComparer.OrdinalIgnoreCase)
 
+        Friend Sub New(ByVal agent As AxAgent)
+            Me.agent = agent
+        End Sub
+
         Public Sub Load(ByVal id As String, ByVal file As String)
-            loaded(id) = New AgentCharacter(IO.Path.GetFileNameWithoutExtension(file))
+            Unload(id)
+            loaded(id) = New AgentCharacter(agent.NewWindow(IO.Path.GetFileNameWithoutExtension(file)))
         End Sub
 
         Default Public ReadOnly Property Item(ByVal id As String) As AgentObjects.IAgentCtlCharacterEx
@@ -58,6 +70,7 @@ Namespace AxAgentObjects
         End Property
 
         Public Sub Unload(ByVal id As String)
+            If loaded.ContainsKey(id) Then loaded(id).window.Close()
             loaded.Remove(id)
         End Sub
     End Class
@@ -65,23 +78,24 @@ Namespace AxAgentObjects
     Public Class AgentCharacter
         Implements AgentObjects.IAgentCtlCharacterEx
 
-        Private ReadOnly name As String
+        Friend ReadOnly window As Form
 
-        Public Sub New(ByVal name As String)
-            Me.name = name
+        Public Sub New(ByVal window As Form)
+            Me.window = window
         End Sub
 
         Public Sub Show() Implements AgentObjects.IAgentCtlCharacterEx.Show
+            window.Show()
             Play("Show")
         End Sub
 
         ' A \Map="spoken"="balloon"\ tag says its spoken part.
         Public Sub Speak(ByVal text As String) Implements AgentObjects.IAgentCtlCharacterEx.Speak
-            Console.WriteLine(name & ": " & System.Text.RegularExpressions.Regex.Replace(text, "\\Map=""*(.*?)""*=""*.*?""*\\", "$1"))
+            Console.WriteLine(window.Text & ": " & System.Text.RegularExpressions.Regex.Replace(text, "\\Map=""*(.*?)""*=""*.*?""*\\", "$1"))
         End Sub
 
         Public Sub Play(ByVal animation As String) Implements AgentObjects.IAgentCtlCharacterEx.Play
-            Console.WriteLine(name & ": (" & animation & ")")
+            Console.WriteLine(window.Text & ": (" & animation & ")")
         End Sub
     End Class
 End Namespace

@@ -67,12 +67,13 @@ Public Class PracticeTests
     <Fact>
     Public Sub ClickingMerlinRepeatsTheWordAndDoubleClickingSaysTheSentence()
         Dim p = Start(0)
+        Dim merlin = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text = "Merlin").Controls(0)
         p.TextBox1.Text = "cat"
-        Raise(p.AxAgent1, "OnDoubleClick")
+        Raise(merlin, "OnDoubleClick")
         p.TextBox1.Text = "dog"
-        Raise(p.AxAgent1, "OnDoubleClick")
-        Raise(p.AxAgent1, "OnDoubleClick")
-        Raise(p.AxAgent1, "OnClick")
+        Raise(merlin, "OnDoubleClick")
+        Raise(merlin, "OnDoubleClick")
+        Raise(merlin, "OnClick")
         Dim lines = said.ToString().Replace(vbCr, "").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal({"Merlin: dog", "Merlin: (Wave)", "Merlin: dog", "Merlin: sun", "Merlin: (Wave)",
                       "Merlin: (DoMagic1)", "Merlin: the sun is hot,", "Merlin: sun", "Merlin: (Wave)", "Merlin: sun"}, lines.Skip(3).ToArray())
