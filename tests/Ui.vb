@@ -8,7 +8,6 @@ Module Ui
     Public Inputs As New Queue(Of String)   ' what to type into the next InputBox prompts
     Public Dialog As OpenFileDialog         ' the open dialog to answer with FileToOpen
     Public FileToOpen As String
-    Public OnMessage As Action(Of String)   ' runs while a message box is open
     Private ticker As Timer
 
     ' A working folder whose C:/DATA, with the links C:/data and c:, receives every spelling of
@@ -23,7 +22,7 @@ Module Ui
         Process.Start("ln", "-s DATA " & root & "/C:/data").WaitForExit()
         Process.Start("ln", "-s C: " & root & "/c:").WaitForExit()
         Environment.CurrentDirectory = root
-        Seen.Clear() : Inputs.Clear() : Dialog = Nothing : OnMessage = Nothing
+        Seen.Clear() : Inputs.Clear() : Dialog = Nothing
         If ticker IsNot Nothing Then ticker.Dispose()
         ticker = New Timer With {.Interval = 50}
         AddHandler ticker.Tick, AddressOf Answer
@@ -66,7 +65,6 @@ Module Ui
         For Each f As Form In New ArrayList(Application.OpenForms)
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 Seen.Add(f.Text & "|" & CStr(Member(f, "msgbox_text")))
-                If OnMessage IsNot Nothing Then OnMessage(Last())
                 f.DialogResult = DialogResult.Yes
             ElseIf f.GetType() Is GetType(Form) AndAlso f.Visible Then
                 ' InputBox's prompt: a plain form with a text box and an OK button
