@@ -242,7 +242,7 @@ Public Class Tools
         Dim b As Boolean
         b = True
         ' Whether register.bee exists decides both the unregistered notice and the download line
-        ' below.
+        ' below. The path has forward slashes, which Mono's existence check needs too.
         Dim file1 As New System.IO.FileInfo("C:/DATA/register.bee")
         RichTextBox2.ResetText()
 
