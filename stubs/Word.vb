@@ -9,16 +9,12 @@ Namespace Word
         Public Top As Integer
 
         Public Sub Quit()
-            Documents.Items.Clear()
         End Sub
     End Class
 
     Public Class Documents
-        Friend ReadOnly Items As New Collections.Generic.List(Of Document)
-
         Public Function Add() As Document
-            Add = New Document
-            Items.Add(Add)
+            Return New Document
         End Function
     End Class
 
