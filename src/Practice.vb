@@ -118,6 +118,7 @@ Public Class Practice
 		Try
 			FileOpen(1, "C:\DATA\words.bee", OpenMode.Input)
 		Catch err As System.IO.FileNotFoundException
+			Timer1.Stop()
 			MessageBox.Show("Word file missing!Check the FAQ or contact us!", "NO data file", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End Try
@@ -165,6 +166,7 @@ Public Class Practice
 			DWord1 = LineInput(1)
 		Catch err As System.IO.EndOfStreamException
 			FileClose(1)
+			Timer1.Stop()
 			MessageBox.Show("No more words, for this specific level was found.", "No Words", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End Try

@@ -169,9 +169,9 @@ Partial Public Class Register
             Exit Sub
         End If
 
-        ' Scans zero-based positions 1 to Length - 1, so the first character is not tested.
-        ' Select(i, 1) highlights the same character that was found.
-        For i = 1 To email.Length - 1
+        ' Scans zero-based positions 0 to Length - 1. Select(i, 1) highlights the same
+        ' character that was found.
+        For i = 0 To email.Length - 1
             If email(i) = " " Or _
                 email(i) = "!" Or _
                 email(i) = "#" Or _

@@ -46,6 +46,8 @@ Namespace AxAgentObjects
                                            If e.Button = MouseButtons.Left And Not dragging Then RaiseEvent DragStart(Me, New _AgentEvents_DragStartEvent)
                                            dragging = e.Button = MouseButtons.Left
                                        End Sub
+            ' The character goes away with the control that loaded it.
+            AddHandler Disposed, Sub() window.Close()
             Return window
         End Function
     End Class
@@ -84,8 +86,11 @@ Namespace AxAgentObjects
             Me.window = window
         End Sub
 
+        ' Agent's character never takes the focus from the program's window, so the owner's
+        ' control gets it back.
         Public Sub Show() Implements AgentObjects.IAgentCtlCharacterEx.Show
             window.Show()
+            If window.Owner IsNot Nothing Then window.Owner.ActiveControl?.Focus()
             Play("Show")
         End Sub
 

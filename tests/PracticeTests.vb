@@ -42,15 +42,17 @@ Public Class PracticeTests
     Public Sub StartRefusesNoLevelAndALevelWithoutWords()
         Dim p = Start(-1)
         Assert.Equal("No level|Please select a level first!", Last())
-        p = Start(5)
+        p = Start(5, True)
         Assert.Equal("No Words|No more words, for this specific level was found.", Last())
+        Assert.False(p.Timer1.Enabled)
         p.Close()
         File.Delete("C:/DATA/words.bee")
-        p = New bees.Practice
+        p = New bees.Practice With {.timely = True}
         p.Show()
         p.ListBox1.SelectedIndex = 0
         p.Button1.PerformClick()
         Assert.Equal("NO data file|Word file missing!Check the FAQ or contact us!", Last())
+        Assert.False(p.Timer1.Enabled)
     End Sub
 
     <Fact>

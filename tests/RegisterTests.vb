@@ -46,6 +46,7 @@ Public Class RegisterTests
         refuse(r.TextBox6, "", "Please enter your contact e-mail address.")
         refuse(r.TextBox6, "ann.example.org", "Please enter a valid e-mail address.")
         refuse(r.TextBox6, "ann lee@example.org", "Please enter a valid e-mail address.")
+        refuse(r.TextBox6, "!ann@example.org", "Please enter a valid e-mail address.")
         refuse(r.TextBox7, "", "Please enter a zip/postal code.")
         r.DateTimePicker1.Value = Today.AddYears(-17)
         r.Button1.PerformClick()
