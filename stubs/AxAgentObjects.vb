@@ -46,8 +46,6 @@ Namespace AxAgentObjects
                                            If e.Button = MouseButtons.Left And Not dragging Then RaiseEvent DragStart(Me, New _AgentEvents_DragStartEvent)
                                            dragging = e.Button = MouseButtons.Left
                                        End Sub
-            ' The character goes away with the control that loaded it.
-            AddHandler Disposed, Sub() window.Close()
             Return window
         End Function
     End Class
@@ -58,6 +56,12 @@ Namespace AxAgentObjects
 
         Friend Sub New(ByVal agent As AxAgent)
             Me.agent = agent
+            ' The characters go away with the control that loaded them.
+            AddHandler agent.Disposed, Sub()
+                                           For Each c In loaded.Values
+                                               c.window.Close()
+                                           Next
+                                       End Sub
         End Sub
 
         Public Sub Load(ByVal id As String, ByVal file As String)
