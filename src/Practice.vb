@@ -217,13 +217,15 @@ Public Class Practice
 		End If
 		
 		FileClose(1)
+		' With no word left, answers typed before the next Start are not checked.
+		DWord = Nothing
 		
 		TextBox1.ResetText()
 		
 		If Label2.Visible = False Then
 			Label2.Visible = True
 			' For 7 right out of 9, Round(0.777, 2) = 0.78, which shows as 78.
-			Percent = Math.Round(RightAnswer / Total, 2) * 100
+			If Total > 0 Then Percent = Math.Round(RightAnswer / Total, 2) * 100
 			
 			Label2.Text = "(Total number of words= " & Total & " ) ( Correct Answers= " & RightAnswer & " ) ( Wrong answers=" & Wrong & ") (" & Percent & "%)"
 		End If
@@ -375,7 +377,7 @@ Public Class Practice
 			Character.Speak("\Map=" & Chr(34) & Chr(34) & DSentence & Chr(34) & Chr(34) & "=" & Chr(34) & Chr(34) & "\")
 			DSentence = ""
 		Else
-			Character.Speak(DWord)
+			Character.Speak("\Map=" & Chr(34) & Chr(34) & DWord & Chr(34) & Chr(34) & "=" & Chr(34) & Chr(34) & "\")
 			TextBox1.SelectAll()
 			TextBox1.Focus()
 		End If
@@ -388,8 +390,9 @@ Public Class Practice
 	End Sub
 	
 	Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
-		' The answer is checked as soon as its length reaches the word's, with no Enter needed.
-		If TextBox1.Text.Length > 0 And TextBox1.Text.Length >= DWord.Length Then
+		' The answer is checked as soon as its length reaches the word's, with no Enter needed, and
+		' only while a word has been said.
+		If DWord IsNot Nothing AndAlso TextBox1.Text.Length > 0 AndAlso TextBox1.Text.Length >= DWord.Length Then
 			results()
 			runpractice()
 		End If

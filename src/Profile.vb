@@ -55,7 +55,10 @@ Partial Public Class Profile
         Dim newage As Integer
         nowdate = Now.Date
         newage = CInt(DateDiff(DateInterval.Year, DateTimePicker1.Value, nowdate))
-        If newage < 15 Then
+        ' DateDiff counts calendar years, so a birthday still to come this year takes one off.
+        If DateTimePicker1.Value.Date.AddYears(newage) > nowdate Then newage = newage - 1
+        If newage < 16 Then
+            ageok = False
             MessageBox.Show("According to what you have set, you are under 16! Please check the date again.", "Under age!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             DateTimePicker1.Focus()
             DateTimePicker1.Select()

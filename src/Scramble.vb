@@ -81,6 +81,8 @@ Public Class Scramble
         If (Button1.Enabled <> True) Then
             Button1.Enabled = True
         End If
+        Button2.Enabled = False
+        Button3.Enabled = False
         TextBox2.ResetText()
         TextBox2.Focus()
         TextBox2.Select()

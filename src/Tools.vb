@@ -68,8 +68,10 @@ Public Class Tools
         Dim SelectedIndex As Integer
         Try
             ' Reading Index throws when no node is selected, and that exception serves as the "no
-            ' list" check. Index is then used as a root node position, so a list node is expected.
+            ' list" check. Index is then used as a root node position, so a selected word counts as
+            ' no list too.
             SelectedIndex = TreeView1.SelectedNode.Index
+            If TreeView1.SelectedNode.Parent IsNot Nothing Then Throw New NullReferenceException
 
         Catch objNre As NullReferenceException
             MessageBox.Show("Please select a list by click on list name.", "No List", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -506,8 +508,7 @@ Public Class Tools
         Catch objFileNotFound As FileNotFoundException
             'there is no original file (maybe someone erase ! create a new one!
             FileClose(7)
-            ' The new index names Main, and an empty Main.bee is made with it, since a missing
-            ' list file stops the load when it is opened.
+            ' The new index names Main, and an empty Main.bee is made with it.
             FileOpen(7, "C:\DATA\lists.bee", OpenMode.Output)
             PrintLine(7, "Main" & "," & "C:\data\Main.bee" & ",")
             FileClose(7)
@@ -546,11 +547,11 @@ Public Class Tools
                 Try
 98:                 FileOpen(8, levelname, OpenMode.Input)
                 Catch objFilenotFoun As FileNotFoundException
-                    ' A missing list file stops the load, so lists after it in the index are not
-                    ' shown.
+                    ' A missing list file is shown as an empty list, and the lists after it in the
+                    ' index still load.
                     FileClose(8)
-                    FileClose(7)
-                    Exit Sub
+                    C = C + 1
+                    Continue Do
                 End Try
                 Do Until EOF(8)
                     TreeView1.Nodes(C).Nodes.Add(LineInput(8))
@@ -567,6 +568,7 @@ Public Class Tools
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Dim b As Boolean
         b = True
+        If TreeView1.SelectedNode Is Nothing Then Exit Sub
         Cursor.Current = Cursors.WaitCursor 'set busy cursor
         ' A node must be selected. Nodes with a parent are words and root nodes are lists.
         ' Removals here only change the tree until the form closes.
@@ -610,8 +612,14 @@ Public Class Tools
         Cursor.Current = Cursors.WaitCursor 'set busy cursor
         'build the file path
         Dim path As String
-        ' A name matching an existing list gets its file emptied by the Output open below, and a
-        ' second index entry is appended.
+        ' A name already in the Word Bank is refused, since the Output open below would empty its
+        ' file.
+        For Each Node As TreeNode In TreeView1.Nodes
+            If String.Compare(Node.Text, l, True) = 0 Then
+                MessageBox.Show("There is already a list named " & l & ".", "Add a new list", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+        Next
         path = "C:\DATA\" & l & ".bee"
         'make the file
         FileOpen(8, path, OpenMode.Output)
@@ -642,7 +650,7 @@ Public Class Tools
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         'set a new active  list-copy the active list to the active file
         Cursor.Current = Cursors.WaitCursor 'set busy cursor
-        If TreeView1.SelectedNode.Parent Is Nothing = True Then
+        If TreeView1.SelectedNode IsNot Nothing AndAlso TreeView1.SelectedNode.Parent Is Nothing = True Then
             'is parent so make it active
             Dim listWorked As String = TreeView1.SelectedNode.Text
             ' words.bee is the active list, and any previous copy is overwritten.

@@ -42,9 +42,17 @@ Public Class PracticeTests
     Public Sub StartRefusesNoLevelAndALevelWithoutWords()
         Dim p = Start(-1)
         Assert.Equal("No level|Please select a level first!", Last())
-        p = Start(5, True)
+        p.TextBox1.Text = "cat"
+        p.ListBox1.SelectedIndex = 0
+        p.Button1.PerformClick()
+        p.Button2.PerformClick()
+        p.timely = True
+        p.ListBox1.SelectedIndex = 5
+        p.Button1.PerformClick()
         Assert.Equal("No Words|No more words, for this specific level was found.", Last())
         Assert.False(p.Timer1.Enabled)
+        p.TextBox1.Text = "cat"
+        Assert.DoesNotContain("cat", p.RichTextBox1.Text)
         p.Close()
         File.Delete("C:/DATA/words.bee")
         p = New bees.Practice With {.timely = True}

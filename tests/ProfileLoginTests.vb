@@ -26,10 +26,12 @@ Public Class ProfileLoginTests
     Public Sub ProfileWarnsOnUnderAgeBirthDate()
         Fresh()
         Dim p = NewProfile("Tim", "tim", "pw")
-        p.DateTimePicker1.Value = Today.AddYears(-10)
+        p.DateTimePicker1.Value = Today.AddYears(-16).AddDays(1)
         p.DateTimePicker1.Focus()
         p.TextBox2.Focus()
         Assert.StartsWith("Under age!|", Last())
+        p.Button1.PerformClick()
+        Assert.Equal("Tim,,Oak School,ann@example.org,tim,pw," & vbCrLf, Data("pprofile.bee"))
     End Sub
 
     <Fact>

@@ -25,6 +25,10 @@ Public Class ScrambleTests
         Dim s As New bees.Scramble
         s.Show()
         Dim word = NewWord(s)
+        s.TextBox2.Text = "zzz"
+        s.Button1.PerformClick()
+        word = NewWord(s)
+        Assert.False(s.Button2.Enabled)
         For Each b In {s.Button1, s.Button2, s.Button3}
             s.TextBox2.Text = "zzz"
             b.PerformClick()

@@ -31,12 +31,16 @@ Public Class ToolsTests
         t.Close()
         Assert.Equal("Main,c:\data\Main.bee," & vbCrLf, Data("lists.bee"))
         Assert.Equal("cat,The cat sat," & vbCrLf & "dog" & vbCrLf, Data("Main.bee"))
-        Assert.Equal("Main(cat,The cat sat,/dog)", Tree(Open()))
+        Save("lists.bee", Data("lists.bee") & "Gone,c:\data\Gone.bee," & vbCrLf & "Animals,c:\data\Animals.bee," & vbCrLf)
+        Save("Animals.bee", "lion" & vbCrLf)
+        Assert.Equal("Main(cat,The cat sat,/dog);Gone();Animals(lion)", Tree(Open()))
     End Sub
 
     <Fact>
     Public Sub AddingRefusesAnEmptyWordAnEmptyBufferAndNoList()
         Fresh()
+        Save("lists.bee", "Main,c:\data\Main.bee," & vbCrLf)
+        Save("Main.bee", "cat" & vbCrLf)
         Dim t = Open()
         AddWord(t, "")
         Assert.StartsWith("Add|", Last())
@@ -45,7 +49,10 @@ Public Class ToolsTests
         AddWord(t, "cat")
         t.Button4.PerformClick()
         Assert.StartsWith("No List|", Last())
-        Assert.Equal("Main()", Tree(t))
+        t.TreeView1.SelectedNode = t.TreeView1.Nodes(0).Nodes(0)
+        t.Button4.PerformClick()
+        Assert.StartsWith("No List|", Last())
+        Assert.Equal("Main(cat)", Tree(t))
     End Sub
 
     <Fact>
@@ -78,6 +85,11 @@ Public Class ToolsTests
         t.MenuItem4.PerformClick()
         Assert.Equal("Active list|Animals is your active list now.", Last())
         Assert.Equal("cat" & vbCrLf & "dog" & vbCrLf, Data("words.bee"))
+        Inputs.Enqueue("animals")
+        t.MenuItem3.PerformClick()
+        Assert.Equal("Add a new list|There is already a list named animals.", Last())
+        Assert.Equal("Main();Animals(cat/dog)", Tree(t))
+        Assert.Equal("cat" & vbCrLf & "dog" & vbCrLf, Data("Animals.bee"))
         t.TextBox2.Text = " DOG"
         t.Button5.PerformClick()
         Assert.Equal("dog", t.TreeView1.SelectedNode.Text)
@@ -94,6 +106,9 @@ Public Class ToolsTests
         Assert.Equal("Main()", Tree(t))
         t.MenuItem2.PerformClick()
         Assert.Equal("", Tree(t))
+        t.MenuItem1.PerformClick()
+        t.MenuItem4.PerformClick()
+        Assert.StartsWith("No List Selected|", Last())
     End Sub
 
     <Fact>
