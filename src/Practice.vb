@@ -30,8 +30,6 @@ Public Class Practice
 	
 	Private Sub startpractice()
 		
-		Dim Flag As Boolean = True
-		
 		RichTextBox1.Text = "Word                                     Answer " & vbCr
 		RichTextBox1.AppendText("-------------------------------------------------")
 		
@@ -46,15 +44,15 @@ Public Class Practice
 		
 		PictureBox2.Visible = timely
 		
-		If Button1.Enabled = Flag Then
+		If Button1.Enabled = True Then
 			Button1.Enabled = False
 		End If
 		
-		If Label2.Visible = Flag Then
+		If Label2.Visible = True Then
 			Label2.Visible = False
 		End If
 		
-		If RichTextBox1.Visible = Flag Then
+		If RichTextBox1.Visible = True Then
 			RichTextBox1.Visible = False
 		End If
 		
@@ -193,14 +191,13 @@ Public Class Practice
 	End Sub
 	
 	Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-		Dim Flag As Boolean = True
 		Dim Percent As Double
 		
 		Timer1.Stop()
 		
 		AxAgent1.Characters.Unload("Merlin")
 		
-		If TextBox1.Enabled = Flag Then
+		If TextBox1.Enabled = True Then
 			TextBox1.Enabled = False
 		End If
 		
@@ -212,7 +209,7 @@ Public Class Practice
 			Button1.Enabled = True
 		End If
 		
-		If Button2.Enabled = Flag Then
+		If Button2.Enabled = True Then
 			Button2.Enabled = False
 		End If
 		
@@ -245,11 +242,9 @@ Public Class Practice
 	
 	Private Sub runpractice()
 		
-		Dim Flag As Boolean = True
-		
 		' The timer is stopped while the next word loads and restarted after, so each word gets a
 		' full interval.
-		If timely = Flag Then
+		If timely = True Then
 			Timer1.Stop()
 		End If
 		
@@ -277,7 +272,7 @@ Public Class Practice
 			' or Wrong.
 			Total = Total + 1
 			
-			If timely = Flag Then
+			If timely = True Then
 				Timer1.Start()
 			End If
 			
@@ -346,9 +341,7 @@ Public Class Practice
 	End Sub
 	
 	Private Sub Button4_Click(ByVal sender As System.Object, ByVal eventArgs As System.EventArgs)
-		Dim Flag As Boolean = True
-		
-		If Button1.Enabled = False And Button2.Enabled = Flag Then
+		If Button1.Enabled = False And Button2.Enabled = True Then
 			Button2.PerformClick()
 		End If
 		

@@ -15,15 +15,13 @@ Public Class Scramble
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim mytruth As Boolean = True
-
         Dim selWord As String
         Dim firstnum As Integer
         Dim secondnum As Integer
         Dim loopnum As Integer
 
         Cursor.Current = Cursors.WaitCursor
-        If (Label3.Visible = mytruth) Then
+        If (Label3.Visible = True) Then
             Label3.Visible = False
         End If
 
@@ -136,7 +134,6 @@ Public Class Scramble
         CheckTheWord1()
     End Sub
     Private Sub CheckTheWord1()
-        Dim mytruth As Boolean = True
         Dim result As Integer
 
         Label2.Text = "You have 2 chances:"
@@ -156,15 +153,15 @@ Public Class Scramble
                 Label3.Text = "YES!"
                 Label3.ForeColor = Color.Red
             End If
-            If (Button1.Enabled = mytruth) Then
+            If (Button1.Enabled = True) Then
                 Button1.Enabled = False
             End If
 
-            If (Button2.Enabled = mytruth) Then
+            If (Button2.Enabled = True) Then
                 Button2.Enabled = False
             End If
 
-            If (Button3.Enabled = mytruth) Then
+            If (Button3.Enabled = True) Then
                 Button3.Enabled = False
             End If
 
@@ -172,7 +169,7 @@ Public Class Scramble
         Else
 
             ' A miss hands over to Button2, so each guess button works once, in order.
-            If (Button1.Enabled = mytruth) Then
+            If (Button1.Enabled = True) Then
                 Button1.Enabled = False
                 Button2.Enabled = True
                 TextBox2.ResetText()
@@ -188,7 +185,6 @@ Public Class Scramble
         Me.CheckTheWord2()
     End Sub
     Private Sub CheckTheWord2()
-        Dim mytruth As Boolean = True
         Dim result As Integer
 
         Label2.Text = "You have 1 chance:"
@@ -206,15 +202,15 @@ Public Class Scramble
                 Label3.Text = "YES!"
                 Label3.ForeColor = Color.Red
             End If
-            If (Button1.Enabled = mytruth) Then
+            If (Button1.Enabled = True) Then
                 Button1.Enabled = False
             End If
 
-            If (Button2.Enabled = mytruth) Then
+            If (Button2.Enabled = True) Then
                 Button2.Enabled = False
             End If
 
-            If (Button3.Enabled = mytruth) Then
+            If (Button3.Enabled = True) Then
                 Button3.Enabled = False
             End If
 
@@ -222,7 +218,7 @@ Public Class Scramble
         Else
 
             ' Same hand-over, from Button2 to Button3.
-            If (Button2.Enabled = mytruth) Then
+            If (Button2.Enabled = True) Then
                 Button2.Enabled = False
                 Button3.Enabled = True
                 TextBox2.ResetText()
@@ -237,8 +233,6 @@ Public Class Scramble
         checkfinalanswer()
     End Sub
     Private Sub checkfinalanswer()
-        Dim mytruth As Boolean = True
-
         Label2.Text = "You tried 3 times."
         If (String.Compare(LCase(LTrim(ScrambledWord.TrimEnd)), LCase(LTrim(TextBox2.Text.TrimEnd))) = 0) Then
 
@@ -247,15 +241,15 @@ Public Class Scramble
                 Label3.Text = "YES!"
                 Label3.ForeColor = Color.Red
             End If
-            If (Button1.Enabled = mytruth) Then
+            If (Button1.Enabled = True) Then
                 Button1.Enabled = False
             End If
 
-            If (Button2.Enabled = mytruth) Then
+            If (Button2.Enabled = True) Then
                 Button2.Enabled = False
             End If
 
-            If (Button3.Enabled = mytruth) Then
+            If (Button3.Enabled = True) Then
                 Button3.Enabled = False
             End If
 
@@ -264,7 +258,7 @@ Public Class Scramble
 
             ' After the third miss, show the answer in both boxes and move focus to Button4 for a
             ' new word.
-            If (Button3.Enabled = mytruth) Then
+            If (Button3.Enabled = True) Then
                 Button3.Enabled = False
                 TextBox1.Text = ScrambledWord
                 TextBox2.Text = ScrambledWord

@@ -241,8 +241,6 @@ Public Class Tools
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim b As Boolean
-        b = True
         ' Whether register.bee exists decides both the unregistered notice and the download line
         ' below. The path has forward slashes, which Mono's existence check needs too.
         Dim file1 As New System.IO.FileInfo("C:/DATA/register.bee")
@@ -260,7 +258,7 @@ Public Class Tools
         RichTextBox2.AppendText("For School Fund Raising efforts please contact us at: fundforschool@contosolearning.example" & vbCr & vbCr)
 
         RichTextBox2.AppendText("email: info@contosolearning.example" & vbCr)
-        If file1.Exists = b Then
+        If file1.Exists = True Then
             RichTextBox2.AppendText("Need more words? Download here: http://www.contosolearning.example/munchaword/maw.htm" & vbCr)
         End If
 
@@ -566,13 +564,11 @@ Public Class Tools
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        Dim b As Boolean
-        b = True
         If TreeView1.SelectedNode Is Nothing Then Exit Sub
         Cursor.Current = Cursors.WaitCursor 'set busy cursor
         ' A node must be selected. Nodes with a parent are words and root nodes are lists.
         ' Removals here only change the tree until the form closes.
-        If TreeView1.SelectedNode.Parent Is Nothing = False And TreeView1.SelectedNode.IsSelected = b Then
+        If TreeView1.SelectedNode.Parent Is Nothing = False And TreeView1.SelectedNode.IsSelected = True Then
             If MessageBox.Show("Are you sure you want to delete " & TreeView1.SelectedNode.Text & " from " & TreeView1.SelectedNode.Parent.Text & "?", "Delete a word", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 'deleting try to abbord
                 TreeView1.SelectedNode.Remove()
@@ -669,8 +665,6 @@ Public Class Tools
     End Sub
 
     Private Sub locate_a_word(ByVal w As String)
-        Dim b As Boolean
-        b = True
         Dim bfind As Boolean
         bfind = False
         Cursor.Current = Cursors.WaitCursor 'set busy cursor
@@ -707,7 +701,7 @@ Public Class Tools
                 End If
             Next
             ' The search stops at the first match, and later lists are not searched.
-            If bfind = b Then
+            If bfind = True Then
                 Exit For
             End If
         Next
