@@ -32,17 +32,17 @@ Partial Public Class login
             Exit Sub
         End If
         Dim password As String = TextBox2.Text
-        Dim data, name, b, gender, c, user, pass As String
+        Dim data, name, birthdate, school, email, user, pass As String
         FileOpen(1, "C:\DATA\pprofile.bee", OpenMode.Input)
         Do Until EOF(1)
             data = LineInput(1)
             name = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
             data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
-            b = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
+            birthdate = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
             data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
-            gender = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
+            school = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
             data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
-            c = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
+            email = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
             data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
             user = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
             data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
@@ -79,18 +79,18 @@ Partial Public Class login
     Private Sub give_login()
         Dim bdate As String = InputBox("Please enter your date of birth (month/day/year e.g: 7/23/1968):", "Lost Password", , , )
         If bdate = "" Then Exit Sub
-        Dim data, name, b, gender, c, pass, user As String
+        Dim data, name, birthdate, school, email, pass, user As String
         FileOpen(1, "C:\DATA\pprofile.bee", OpenMode.Input)
         Do Until EOF(1)
             data = LineInput(1)
             name = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
             data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
-            b = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
-            If bdate = b Then
+            birthdate = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
+            If bdate = birthdate Then
                 data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
-                gender = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
+                school = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
                 data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
-                c = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
+                email = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
                 data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
                 user = Mid(data, 1, data.IndexOfAny(",".ToCharArray))
                 data = Mid(data, data.IndexOfAny(",".ToCharArray) + 2, data.LastIndexOf(","))
