@@ -1,8 +1,8 @@
 Public Class Scramble
     Inherits System.Windows.Forms.Form
 
-    Private ScrambledWord As String
-    Private DWI As String
+    Private PickedWord As String
+    Private WordLine As String
 
     Public Sub New()
         MyBase.New()
@@ -16,9 +16,9 @@ Public Class Scramble
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim selWord As String
-        Dim firstnum As Integer
-        Dim secondnum As Integer
-        Dim loopnum As Integer
+        Dim linecount As Integer
+        Dim pickedline As Integer
+        Dim linenumber As Integer
 
         Cursor.Current = Cursors.WaitCursor
         If (Label3.Visible = True) Then
@@ -37,14 +37,14 @@ Public Class Scramble
         ' This first pass only counts lines, so the pick below can cover the whole file.
         While EOF(1) = False
             LineInput(1)
-            firstnum += 1
+            linecount += 1
         End While
         FileClose(1)
         Randomize()
-        ' Rnd returns at least 0 and less than 1, so secondnum runs from 1 to firstnum. With 10
-        ' lines it is 1..10. With no lines, firstnum is 0, secondnum is 1, and no line is picked
+        ' Rnd returns at least 0 and less than 1, so pickedline runs from 1 to linecount. With 10
+        ' lines it is 1..10. With no lines, linecount is 0, pickedline is 1, and no line is picked
         ' below.
-        secondnum = CInt(Int(firstnum * Rnd() + 1))
+        pickedline = CInt(Int(linecount * Rnd() + 1))
 
         Try
             FileOpen(1, "C:\DATA\words.bee", OpenMode.Input)
@@ -54,25 +54,25 @@ Public Class Scramble
         End Try
 
         While EOF(1) = False
-            DWI = LineInput(1)
+            WordLine = LineInput(1)
             ' Only the text before the first comma is the word. For "apple,fruit", IndexOf gives 5
             ' and Mid takes "apple".
-            If (InStr(DWI, ",") > 0) Then
-                selWord = Mid(DWI, 1, DWI.IndexOf(","))
+            If (InStr(WordLine, ",") > 0) Then
+                selWord = Mid(WordLine, 1, WordLine.IndexOf(","))
             Else
-                selWord = DWI
+                selWord = WordLine
             End If
-            loopnum += 1
-            If (loopnum = secondnum) Then
-                ' If no line matches, ScrambledWord keeps its previous value, or Nothing on the
+            linenumber += 1
+            If (linenumber = pickedline) Then
+                ' If no line matches, PickedWord keeps its previous value, or Nothing on the
                 ' first round.
-                ScrambledWord = selWord
+                PickedWord = selWord
                 Exit While
             End If
         End While
         FileClose(1)
 
-        TextBox1.Text = ScrambleWord(ScrambledWord)
+        TextBox1.Text = ScrambleWord(PickedWord)
         TextBox1.Text = LCase(TextBox1.Text.Trim)
 
         ' A new round restarts the guess chain at Button1.
@@ -91,7 +91,7 @@ Public Class Scramble
         Cursor.Current = Cursors.Default
     End Sub
     Private Function ScrambleWord(ByVal MyWord As String)
-        Dim Dispatch As String
+        Dim Scrambled As String
         Dim i As Integer
         Dim p As Integer
         Dim Word() As Char
@@ -124,10 +124,10 @@ Public Class Scramble
         Next
 
         For i = 1 To WordLength
-            Dispatch &= CStr(Word(i))
+            Scrambled &= CStr(Word(i))
         Next
 
-        Return LCase(Dispatch)
+        Return LCase(Scrambled)
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -139,8 +139,8 @@ Public Class Scramble
         Label2.Text = "You have 2 chances:"
         Try
             ' Both sides are trimmed and lowercased, so case and outer spaces never count against
-            ' a guess. ScrambledWord is Nothing until a word is loaded.
-            result = String.Compare(LCase(LTrim(ScrambledWord.TrimEnd)), LCase(LTrim(TextBox2.Text.TrimEnd)))
+            ' a guess. PickedWord is Nothing until a word is loaded.
+            result = String.Compare(LCase(LTrim(PickedWord.TrimEnd)), LCase(LTrim(TextBox2.Text.TrimEnd)))
         Catch ErrObj As NullReferenceException
             MessageBox.Show("Your words file is empty or has been deleted!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -189,7 +189,7 @@ Public Class Scramble
 
         Label2.Text = "You have 1 chance:"
         Try
-            result = String.Compare(LCase(LTrim(ScrambledWord.TrimEnd)), LCase(LTrim(TextBox2.Text.TrimEnd)))
+            result = String.Compare(LCase(LTrim(PickedWord.TrimEnd)), LCase(LTrim(TextBox2.Text.TrimEnd)))
         Catch ErrObj As NullReferenceException
             MessageBox.Show("Your words file is empty or has been deleted!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
@@ -234,7 +234,7 @@ Public Class Scramble
     End Sub
     Private Sub checkfinalanswer()
         Label2.Text = "You tried 3 times."
-        If (String.Compare(LCase(LTrim(ScrambledWord.TrimEnd)), LCase(LTrim(TextBox2.Text.TrimEnd))) = 0) Then
+        If (String.Compare(LCase(LTrim(PickedWord.TrimEnd)), LCase(LTrim(TextBox2.Text.TrimEnd))) = 0) Then
 
             If (Label3.Visible <> True) Then
                 Label3.Visible = True
@@ -260,8 +260,8 @@ Public Class Scramble
             ' new word.
             If (Button3.Enabled = True) Then
                 Button3.Enabled = False
-                TextBox1.Text = ScrambledWord
-                TextBox2.Text = ScrambledWord
+                TextBox1.Text = PickedWord
+                TextBox2.Text = PickedWord
                 Label3.Visible = True
                 Label3.Text = "Try again!"
                 Button4.Focus()
