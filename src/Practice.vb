@@ -69,7 +69,7 @@ Public Class Practice
 		TextBox1.Focus()
 		TextBox1.SelectAll()
 		
-		' Merlin must be loaded before veryeasy, because veryeasy calls Character.Speak.
+		' Merlin must be loaded before loadlevel, because loadlevel calls Character.Speak.
 		AxAgent1.Characters.Load("merlin", "Merlin.acs")
 		Character = AxAgent1.Characters("Merlin")
 		Character.Show()
@@ -77,36 +77,36 @@ Public Class Practice
 		' The arguments are the shortest and longest word length, inclusive, matching the text of
 		' each list item.
 		If ListBox1.SelectedIndex <= 0 Then
-			veryeasy(2, 3)
+			loadlevel(2, 3)
 		End If
 		
 		If ListBox1.SelectedIndex = 1 Then
-			veryeasy(3, 4)
+			loadlevel(3, 4)
 		End If
 		
 		If ListBox1.SelectedIndex = 2 Then
-			veryeasy(4, 5)
+			loadlevel(4, 5)
 		End If
 		
 		If ListBox1.SelectedIndex = 3 Then
-			veryeasy(6, 7)
+			loadlevel(6, 7)
 		End If
 		
 		If ListBox1.SelectedIndex = 4 Then
-			veryeasy(7, 9)
+			loadlevel(7, 9)
 		End If
 		
 		If ListBox1.SelectedIndex = 5 Then
-			veryeasy(8, 18)
+			loadlevel(8, 18)
 		End If
 		
 		If ListBox1.SelectedIndex = 6 Then
-			veryeasy(2, 18)
+			loadlevel(2, 18)
 		End If
 	End Sub
 	
 	
-	Private Sub veryeasy(ByVal level1 As Integer, ByVal level2 As Integer)
+	Private Sub loadlevel(ByVal shortest As Integer, ByVal longest As Integer)
 		Dim stre, Mstr As String
 		
 		Total = 0
@@ -135,7 +135,7 @@ Public Class Practice
 				Mstr = stre
 				' Only the word before the first comma is measured against the level. The whole
 				' line is copied so its sentence travels with it.
-				If Mstr.Length >= level1 And Mstr.Length <= level2 Then
+				If Mstr.Length >= shortest And Mstr.Length <= longest Then
 					PrintLine(2, Mstr)
 				End If
 				
@@ -145,7 +145,7 @@ Public Class Practice
 				' length. For "cat, The cat sat," the comma is at 3, and Mid(stre, 1, 3) gives
 				' "cat".
 				Mstr = Mid(stre, 1, stre.IndexOf(","))
-				If Mstr.Length >= level1 And Mstr.Length <= level2 Then
+				If Mstr.Length >= shortest And Mstr.Length <= longest Then
 					PrintLine(2, stre)
 				End If
 			End If
@@ -298,11 +298,11 @@ Public Class Practice
 		Dim column1 As String = Nothing
 		Dim c As Char
 		Dim I As Integer
-		Dim l As Object
+		Dim spaces As Integer
 		
 		result = 0
 		I = 0
-		l = 0
+		spaces = 0
 		
 		' do not accept empty anwser as right, insert N/A
 		If TextBox1.Text.Length <= 0 Then
@@ -314,17 +314,17 @@ Public Class Practice
 		Catch
 		End Try
 		
-		l = 0
+		spaces = 0
 		
 		' Each space in the word takes one tab off the padding. "ice cream" gets 3 tabs instead of
 		' 4, which keeps the answer column aligned.
 		For Each c In DWord
 			If c = " " Then
-				l = l + 1
+				spaces = spaces + 1
 			End If
 		Next 
 		
-		For I = 1 To (4 - l)
+		For I = 1 To (4 - spaces)
 			column1 = column1 & vbTab
 		Next 
 		
