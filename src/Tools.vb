@@ -364,8 +364,8 @@ Public Class Tools
         Table.Columns.Add(column)
 
         ' Create a new DataSet to hold the table
-        Dim dsCustomers As New DataSet
-        dsCustomers.Tables.Add(Table)
+        Dim dsActivities As New DataSet
+        dsActivities.Tables.Add(Table)
 
         Dim points As Integer 'total number of grammar words in a list
         Dim answ As Integer 'number of correct answers
@@ -461,7 +461,7 @@ Public Class Tools
         Loop
 
         FileClose(1)
-        DataGrid1.SetDataBinding(dsCustomers, "RecentActivities")
+        DataGrid1.SetDataBinding(dsActivities, "RecentActivities")
 
         DataGrid1.CaptionText = "Your child's activities"
         Cursor.Current = Cursors.Default 'set to defaut
@@ -498,8 +498,8 @@ Public Class Tools
 
     Private Sub readtree()
         Dim first_level As String   'the text from file list.bee
-        Dim nextlevel As String  'to name the subnode files
-        Dim levelname As String
+        Dim listname As String  'the name of the list, shown as a root node
+        Dim listfile As String
         TreeView1.Nodes.Clear()
         Try
             FileOpen(7, "C:\DATA\lists.bee", OpenMode.Input)
@@ -532,18 +532,18 @@ Public Class Tools
             If first_level.Length > 0 Then
                 'the array structure is text1,text2,text3
                 'read only text1 and assign in a variable
-                nextlevel = Mid(first_level, 1, first_level.IndexOf(","))
+                listname = Mid(first_level, 1, first_level.IndexOf(","))
                 'now move the array to the left
                 first_level = first_level.Substring(first_level.IndexOf(",") + 1)
                 'parse again the array to get the child first level
-                levelname = first_level.Remove(first_level.LastIndexOf(","), 1)
+                listfile = first_level.Remove(first_level.LastIndexOf(","), 1)
                 ' For "Main,C:\data\Main.bee," the steps above give "Main", then
                 ' "C:\data\Main.bee,", then the path with its final comma removed.
-                TreeView1.Nodes.Add(nextlevel)
+                TreeView1.Nodes.Add(listname)
                 'get the last file
-                'levelname is a text file that contains the nextlevel list (to expend the list)
+                'listfile is the text file that holds the words of the list (to expend the list)
                 Try
-98:                 FileOpen(8, levelname, OpenMode.Input)
+                    FileOpen(8, listfile, OpenMode.Input)
                 Catch objFilenotFoun As FileNotFoundException
                     ' A missing list file is shown as an empty list, and the lists after it in the
                     ' index still load.
