@@ -39,7 +39,7 @@ Partial Public Class Register
         Dim country As String
         Dim email As String
         Dim zip As String
-        Dim temp1, temp2 As String
+        Dim mm, dd As String
         ' Only an empty string is rejected here and in the later text checks; a value of spaces
         ' passes.
         If TextBox1.Text = "" Then
@@ -67,19 +67,19 @@ Partial Public Class Register
         ' Str puts a leading space before a non-negative number, so it is trimmed before
         ' measuring. Month 3 gives " 3" and becomes "03".
         If Str(DateTimePicker1.Value.Month).Trim.Length < 2 Then
-            temp1 = "0" & Str(DateTimePicker1.Value.Month).Trim
+            mm = "0" & Str(DateTimePicker1.Value.Month).Trim
         Else
             ' This keeps Str's leading space, which the Trim calls when the date is assembled
             ' remove.
-            temp1 = Str(DateTimePicker1.Value.Month)
+            mm = Str(DateTimePicker1.Value.Month)
         End If
         If Str(DateTimePicker1.Value.Day).Trim.Length < 2 Then
-            temp2 = "0" & Str(DateTimePicker1.Value.Day).Trim
+            dd = "0" & Str(DateTimePicker1.Value.Day).Trim
         Else
-            temp2 = Str(DateTimePicker1.Value.Day)
+            dd = Str(DateTimePicker1.Value.Day)
         End If
         ' Builds yyyy-mm-dd; for example, 7 March 1990 gives "1990-03-07".
-        [date] = Str(DateTimePicker1.Value.Year).Trim & "-" & temp1.Trim & "-" & temp2.Trim
+        [date] = Str(DateTimePicker1.Value.Year).Trim & "-" & mm.Trim & "-" & dd.Trim
 
 
         If ListBox1.SelectedIndex < 0 Then
@@ -216,25 +216,25 @@ Partial Public Class Register
     End Sub
 
     ''' <summary>
-    ''' s1 to s10 are written in the order name, dob, gender, address, city, state, zip, country,
-    ''' email, status. Callers must pass zip before country to match.
+    ''' Each parameter is written as the hidden form field of the same name. Callers must pass zip
+    ''' before country, as the parameters are ordered.
     ''' </summary>
-    Private Sub generate_form(ByVal s1 As String, ByVal s2 As String, ByVal s3 As String, ByVal s4 As String, ByVal s5 As String, ByVal s6 As String, ByVal s7 As String, ByVal s8 As String, ByVal s9 As String, ByVal s10 As String)
+    Private Sub generate_form(ByVal name As String, ByVal dob As String, ByVal gender As String, ByVal address As String, ByVal city As String, ByVal state As String, ByVal zip As String, ByVal country As String, ByVal email As String, ByVal status As String)
         ' File number 1 is used only here; DocumentComplete uses 7.
         FileOpen(1, "C:\DATA\register1.html", OpenMode.Output)
         PrintLine(1, "<html>")
         PrintLine(1, "<body>")
         PrintLine(1, "<form method=""POST"" name=""regform""  action=""http://www.registration-site.example/product/register.php"">")
-        PrintLine(1, "<input type=""hidden"" name=""name"" value=""" & s1 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""dob"" value=""" & s2 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""gender"" value=""" & s3 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""address"" value=""" & s4 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""city"" value=""" & s5 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""state"" value=""" & s6 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""zip"" value=""" & s7 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""country"" value=""" & s8 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""email"" value=""" & s9 & """>")
-        PrintLine(1, "<input type=""hidden"" name=""status"" value=""" & s10 & """>")
+        PrintLine(1, "<input type=""hidden"" name=""name"" value=""" & name & """>")
+        PrintLine(1, "<input type=""hidden"" name=""dob"" value=""" & dob & """>")
+        PrintLine(1, "<input type=""hidden"" name=""gender"" value=""" & gender & """>")
+        PrintLine(1, "<input type=""hidden"" name=""address"" value=""" & address & """>")
+        PrintLine(1, "<input type=""hidden"" name=""city"" value=""" & city & """>")
+        PrintLine(1, "<input type=""hidden"" name=""state"" value=""" & state & """>")
+        PrintLine(1, "<input type=""hidden"" name=""zip"" value=""" & zip & """>")
+        PrintLine(1, "<input type=""hidden"" name=""country"" value=""" & country & """>")
+        PrintLine(1, "<input type=""hidden"" name=""email"" value=""" & email & """>")
+        PrintLine(1, "<input type=""hidden"" name=""status"" value=""" & status & """>")
         PrintLine(1, "</form>")
         ' The page submits its own form as soon as it loads, so no user click is needed in the
         ' browser.
